@@ -25,11 +25,9 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ConnectAndDisconnect_SwitchTheWindowAndTheHostLink()
-        Using Host As New HostStandIn(), F As New Form1()
-            F.Show()
-            F.BConnect.PerformClick()
-            Host.WaitFor("< 43")
+        Using Host As New HostStandIn(), F As Form1 = Host.ConnectedForm()
             Host.WaitFor("> 41;0")
+            Host.WaitFor("> 43;0")
             Assert.False(F.BConnect.Enabled)
             Assert.True(F.BDisconnect.Enabled)
             For Each C As Control In New Control() {F.GBMess, F.GBSpur, F.GBEinheit, F.GBVermess, F.GBKorrektur, F.NUDF}

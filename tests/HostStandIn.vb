@@ -1,6 +1,7 @@
 Imports System.IO
 Imports System.Text
 Imports System.Threading
+Imports Timer = System.Windows.Forms.Timer
 
 ' The tests share the host's fixed ports, so they run one after another.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -19,6 +20,9 @@ Public Class HostStandIn
     Private ReadOnly Host As Process
     Private ReadOnly SceneFile As String = Path.GetTempFileName()
     Private ReadOnly Output As New List(Of String)
+    ' Closes any message box that Form1 opens, so that a test fails on it instead of waiting.
+    Private ReadOnly BoxWatch As New Timer() With {.Interval = 100}
+    Private ReadOnly Boxes As New List(Of String)
 
     Public Sub New(Optional ByVal sceneText As String = Scene)
         File.WriteAllText(SceneFile, sceneText, New UTF8Encoding(False))
@@ -35,31 +39,58 @@ Public Class HostStandIn
                                                 End SyncLock
                                             End Sub
         Host.BeginOutputReadLine()
-        WaitFor("listening")
+        WaitUntil(Function(l) l.Contains("listening"), 1, "listening")
     End Sub
 
-    ' Waits until the stand-in has printed a line that contains text, count times in all.
-    Public Sub WaitFor(ByVal text As String, Optional ByVal count As Integer = 1)
+    ' Waits until the stand-in has printed this line count times in all.
+    Public Sub WaitFor(ByVal line As String, Optional ByVal count As Integer = 1)
+        WaitUntil(Function(l) l = line, count, line)
+    End Sub
+
+    Private Sub WaitUntil(ByVal printed As Func(Of String, Boolean), ByVal count As Integer, ByVal what As String)
         Dim Deadline As Date = Date.Now.AddSeconds(20)
         Do
             SyncLock Output
-                If Output.Where(Function(l) l.Contains(text)).Count() >= count Then Exit Sub
+                If Output.Where(printed).Count() >= count Then Exit Sub
             End SyncLock
             Thread.Sleep(20)
         Loop While Date.Now < Deadline
-        Assert.True(False, "The stand-in did not print """ & text & """:" & vbLf & String.Join(vbLf, Output))
+        Assert.True(False, "The stand-in did not print """ & what & """:" & vbLf & String.Join(vbLf, Output))
     End Sub
 
     ' Selects objects as a user does at the stand-in's console; no names clears the selection.
     Public Sub SelectObjects(ByVal names As String)
+        Dim Answer As String = "selected: " & names
+        Dim Before As Integer
+        SyncLock Output
+            Before = Output.Where(Function(l) l = Answer).Count()
+        End SyncLock
         Host.StandardInput.WriteLine(("select " & names).Trim())
         Host.StandardInput.Flush()
-        WaitFor("selected: " & names)
+        WaitFor(Answer, Before + 1)
     End Sub
+
+    ' Opens Form1 and clicks its Connect button, as a user does.
+    Public Function ConnectedForm() As Form1
+        Dim F As New Form1()
+        AddHandler BoxWatch.Tick, Sub()
+                                      For Each Box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(o) o IsNot F).ToArray()
+                                          Boxes.Add(Box.Text)
+                                          Box.Close()
+                                      Next
+                                  End Sub
+        BoxWatch.Start()
+        F.Show()
+        F.BConnect.PerformClick()
+        WaitFor("< 43")
+        Return F
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not Host.HasExited Then Host.Kill()
         Host.WaitForExit()
         File.Delete(SceneFile)
+        BoxWatch.Dispose()
+        Assert.True(Boxes.Count = 0, "Form1 opened a message box: " & String.Join(", ", Boxes))
     End Sub
 End Class
