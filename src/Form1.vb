@@ -238,7 +238,22 @@ Public Class Form1
         End If
 
         TBA.Text = C_Parameter(0)
-        Clients.Send_Command("108;" & TBA.Text)
+        ' If the size request fails, C_Parameter still holds the selection reply, so the labels
+        ' are cleared as for a lost connection.
+        If Not Clients.Send_Command("108;" & TBA.Text) Then
+            TBA.Text = ""
+            Lx.Text = ""
+            Ly.Text = ""
+            Lz.Text = ""
+            LGX.Text = ""
+            LGY.Text = ""
+            LGZ.Text = ""
+
+            If Fehleranzeige Then
+                MessageBox.Show("Verbindungsfehler", "Verbindung", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            End If
+            Exit Sub
+        End If
         ' Converts a model size to the real size. Faktor1 is the scale denominator and Faktor2 is
         ' millimetres per display unit. Example: 100 in H0 (87), shown in metres: 100 * 87 / 1000
         ' = 8.7.

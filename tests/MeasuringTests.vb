@@ -1,4 +1,8 @@
+﻿Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
 Imports System.Reflection
+Imports System.Threading
 
 ' The measuring jobs of Form1, each through its own controls against the stand-in host's scene
 ' (HostStandIn.Scene). In H0 (1:87), shown in m, Haus (120 x 80 x 100 mm) is 10,44 x 6,96 x 8,7,
@@ -42,6 +46,40 @@ Public Class MeasuringTests
                 Assert.All(Fields, Sub(C) Assert.Equal("", C.Text))
             Next
         End Using
+    End Sub
+
+    ' A host that selects Haus but then refuses its size, which the stand-in never does: the
+    ' fields are cleared instead of the selection reply being read as the size.
+    <Fact>
+    Public Sub Messen_ClearsTheFieldsWhenTheHostRefusesTheSize()
+        Dim Listeners As TcpListener() = {New TcpListener(IPAddress.Loopback, 31285), New TcpListener(IPAddress.Loopback, 31286)}
+        Array.ForEach(Listeners, Sub(L) L.Start())
+        Dim Host As New Thread(Sub()
+                                   Using Commands As TcpClient = Listeners(0).AcceptTcpClient(), Events As TcpClient = Listeners(1).AcceptTcpClient()
+                                       Dim Reader As New StreamReader(Commands.GetStream())
+                                       Dim Writer As New StreamWriter(Commands.GetStream()) With {.AutoFlush = True}
+                                       Dim Line As String = Reader.ReadLine()
+                                       While Line IsNot Nothing
+                                           Writer.Write(If(Line = "130", "130;Haus", If(Line.EndsWith(";0"), Line.Split(";"c)(0), "ERR;no size")) & vbLf)
+                                           Line = Reader.ReadLine()
+                                       End While
+                                   End Using
+                               End Sub)
+        Host.Start()
+        Try
+            Using F As New Form1()
+                F.Show()
+                F.BConnect.PerformClick()
+                Dim Fields As Control() = {F.TBA, F.Lx, F.Ly, F.Lz, F.LGX, F.LGY, F.LGZ}
+                MarkStale(Fields)
+                F.RBMM.Checked = True
+                Assert.All(Fields, Sub(C) Assert.Equal("", C.Text))
+            End Using
+        Finally
+            Clients.Disconnect()
+            Host.Join()
+            Array.ForEach(Listeners, Sub(L) L.Stop())
+        End Try
     End Sub
 
     <Fact>
